@@ -9,7 +9,7 @@ Public Class AboutForm
 
     End Sub
     Private Sub AboutForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Me.Icon = My.Forms.MainWindow.Icon
+        Me.Icon = My.Forms.TaskCanvasMainFrm.Icon
         lblVersion.Text = "version " + CStr(My.Application.Info.Version.Major) + "." + CStr(My.Application.Info.Version.Minor) + "." + CStr(My.Application.Info.Version.Revision)
 
         ' Only RegLbl changes here; Label1 keeps its designer text in both cases.

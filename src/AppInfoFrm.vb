@@ -9,11 +9,11 @@ Public Class AppInfoFrm
 
     Private Sub frm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
-            Me.Icon = AppContext.Forms.TaskCanvasMainFrm.Icon
-            AppIcon.Image = AppContext.Forms.TaskCanvasMainFrm.AppImageList.Images(DocId.ToString)
+            Me.Icon = My.Forms.TaskCanvasMainFrm.Icon
+            AppIcon.Image = My.Forms.TaskCanvasMainFrm.AppImageList.Images(DocId.ToString)
             If AppIcon.Image Is Nothing Then
                 ' Falls back to image 0 when no image is keyed by DocId.
-                AppIcon.Image = AppContext.Forms.TaskCanvasMainFrm.AppImageList.Images(0)
+                AppIcon.Image = My.Forms.TaskCanvasMainFrm.AppImageList.Images(0)
             End If
             Dim catLookup As New AppData.TaskItem
             ' Index 0 is skipped, and the last task whose cat_id equals DocId wins.
@@ -65,7 +65,7 @@ Public Class AppInfoFrm
     Private Sub Closebtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Closebtn.Click
         ' The doc-tracking fields are copied back before dosave, so the save includes them.
         setCatCombo()
-        Persistence.dosave()
+        DataStore.SaveHistoryFile()
         Me.Close()
 
     End Sub
@@ -79,8 +79,8 @@ Public Class AppInfoFrm
         Dim doxref As Integer = 0
         CatCombo.Items.Clear()
         For Each cl As AppData.CategoryInfo In AppData.Categories
-            CatCombo.Items.Add(cl.cat_title)
-            catidReference(doxref) = cl.cat_id
+            CatCombo.Items.Add(cl.Name)
+            catidReference(doxref) = cl.CatId
             doxref += 1
         Next
 
@@ -88,8 +88,8 @@ Public Class AppInfoFrm
         If AppData.Documents(DocId).p_cat_no > 0 Then
             Dim cpx As AppData.CategoryInfo = AppData.getCat(AppData.Documents(DocId).p_cat_no)
             ' Selection is by title, so when titles repeat, the first matching item is chosen.
-            CatCombo.SelectedItem = cpx.cat_title
-            lblDescriptionChange(cpx.cat_path)
+            CatCombo.SelectedItem = cpx.Name
+            lblDescriptionChange(cpx.RgbColor)
 
         Else
 
@@ -189,7 +189,7 @@ Public Class AppInfoFrm
             ' document with p_cat_no 0 gets the first category's id.
             AppData.Documents(DocId).p_cat_no = catidReference(CatCombo.SelectedIndex)
             Dim catPrx = AppData.getCat(AppData.Documents(DocId).p_cat_no)
-            lblDescriptionChange(catPrx.cat_path)
+            lblDescriptionChange(catPrx.RgbColor)
         End If
     End Sub
 

@@ -17,7 +17,7 @@ Public Class CatsFrm
         PopulateList(0)
         SaveBtn.Enabled = False
 
-        Me.Icon = AppContext.MainFrm.GteModuleLogo.Icon
+        Me.Icon = My.Forms.TaskCanvasMainFrm.GteModuleLogo.Icon
     End Sub
     Private Sub PopulateList(Optional ByVal SelId As Integer = -1)
         Dim I As Integer

@@ -9,7 +9,7 @@ Public Class ExportFrm
     End Sub
 
     Private Sub ExportFrm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Me.Icon = My.Forms.Tv.Icon
+        Me.Icon = My.Forms.TaskCanvasMainFrm.Icon
     End Sub
 
     Private Sub CloseBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseBtn.Click
@@ -46,8 +46,8 @@ Public Class ExportFrm
             ' 23:59:59.
             fdtFrom = New DateTime(fdtFrom.Year, fdtFrom.Month, fdtFrom.Day, 0, 0, 0)
             fdtTo = New DateTime(fdtTo.Year, fdtTo.Month, fdtTo.Day, 23, 59, 59)
-            Dim dblTmFrom As Double = AppData.gTime2(fdtFrom)
-            Dim dblTmTo As Double = AppData.gTime2(fdtTo)
+            Dim dblTmFrom As Double = AppData.TimeToDouble(fdtFrom)
+            Dim dblTmTo As Double = AppData.TimeToDouble(fdtTo)
 
 
             Dim saveExport As String = "Comma-Separated File (*.csv) | *.csv"
@@ -103,7 +103,7 @@ Public Class ExportFrm
                     fout.Append(theQuote & "Auto" & theQuote & theDelim)
                 End If
                 ' PenNo indexes Categories; an index outside it throws into the Catch.
-                fout.Append(theQuote & AppData.Categories(CInt(actRdr(strNPenNo))).sName & theQuote & theDelim)
+                fout.Append(theQuote & AppData.Categories(CInt(actRdr(strNPenNo))).Name & theQuote & theDelim)
                 If bExpFore Then
                     ' A null foreground still writes an empty quoted field, keeping the column
                     ' count.

@@ -107,7 +107,7 @@ Partial Class InfoPop
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(3, 3)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
         Me.TableLayoutPanel1.RowCount = 1
-        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.AutoSize))
         Me.TableLayoutPanel1.Size = New System.Drawing.Size(141, 38)
         Me.TableLayoutPanel1.TabIndex = 0
         '
@@ -122,7 +122,7 @@ Partial Class InfoPop
         Me.ControlBox = False
         Me.Controls.Add(Me.FlowLayoutPanel1)
         Me.DoubleBuffered = True
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "InfoPop"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False

@@ -19,7 +19,7 @@ Public Class OptionsFrm
             IdleNumeric.Value = CInt(AppData.auto_hide_time)
             UpdateRateNumeric.Value = CInt(AppData.canvas_update_rate)
             StatUpdateRateNumeric.Value = CInt(AppData.statistics_update_rate)
-            AlwaysOnTopCheck.Checked = AppContext.Forms.MainForm.TopMost
+            AlwaysOnTopCheck.Checked = My.Forms.TaskCanvasMainFrm.TopMost
 
             RunAtStartupCheck.Checked = get_run_on_start() ''run on startup property
             HideBackgroundCheck.Checked = AppData.tray_on_background
@@ -51,7 +51,7 @@ Public Class OptionsFrm
         ' index, so both must be filled in the same order.
         For i As Integer = 1 To AppData.Documents.Length - 1
             If (AppData.Documents(i).enabled = 1) Then
-                HiddenList.Items.Add(AppData.Documents(i).name)
+                HiddenList.Items.Add(AppData.Documents(i).p_name)
                 hidden_procs(hid_procs) = i
                 hid_procs += 1
             End If
@@ -63,11 +63,11 @@ Public Class OptionsFrm
         AppData.canvas_update_rate = CInt(UpdateRateNumeric.Value)
 
         ' The stored rate is multiplied by 1000 for the timer interval, so a rate of 2 gives 2000.
-        AppContext.Forms.MainForm.poll_timer.Interval = AppData.canvas_update_rate * 1000
+        My.Forms.TaskCanvasMainFrm.poll_timer.Interval = AppData.canvas_update_rate * 1000
 
         AppData.statistics_update_rate = CInt(StatUpdateRateNumeric.Value)
         AppData.startup_minimized = StartMinimizedCheck.Checked
-        AppContext.Forms.MainForm.TopMost = AlwaysOnTopCheck.Checked
+        My.Forms.TaskCanvasMainFrm.TopMost = AlwaysOnTopCheck.Checked
 
         ' The Run key is only written or removed when the user toggled the checkbox after load.
         If updated_settings Then
