@@ -43,7 +43,7 @@ Public Class TaskCanvasMainFrm
                 Dim key As String = i.ToString
                 If Not AppImageList.Images.ContainsKey(key) Then
                     Try
-                        AppImageList.Images.Add(key, Icon.ExtractAssociatedIcon(AppData.Documents(i).p_path))
+                        AppImageList.Images.Add(key, System.Drawing.Icon.ExtractAssociatedIcon(AppData.Documents(i).p_path))
                     Catch ex As Exception
                         ' No icon for this path: the item shows image 0.
                     End Try

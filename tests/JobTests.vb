@@ -11,6 +11,9 @@ Public Class JobTests
             Assert.Equal("1:02:05", items(0).SubItems(1).Text)
             Assert.Equal("Browser", items(1).Text)
             Assert.Equal("0:01:00", items(1).SubItems(1).Text)
+            fx.Exec("INSERT INTO APPTIME VALUES (2, 60, strftime('%s', 'now'))")
+            AppFixture.Raise(fx.Main.poll_timer, "OnTick", EventArgs.Empty)
+            Assert.Equal("0:02:00", fx.Main.AppList.Items(1).SubItems(1).Text)
         End Using
     End Sub
 
