@@ -9,7 +9,8 @@ Module Program
         If args.Length > 0 Then
             Database.Open(args(0))
         Else
-            Database.Open(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "TaskCanvas.db"))
+            ' Windows always has that folder; under Mono a new account may lack it, so it is created.
+            Database.Open(IO.Path.Combine(IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)).FullName, "TaskCanvas.db"))
         End If
         DataStore.Load()
         ' The dialogs reach the main window through My.Forms, so this runs that same instance.
