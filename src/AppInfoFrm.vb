@@ -134,6 +134,7 @@ Public Class AppInfoFrm
                     End If
                 End Using
             End With
+            objcmd.Dispose()
             ActiveTimeLbl.Text = "Total Time Active: " & totalTime
             ActiveTimetodayLbl.Text = "Total Time Active (Current date): " & totalTimeToday
         Catch ex As Exception
@@ -177,9 +178,11 @@ Public Class AppInfoFrm
         Dim cbmp As New Bitmap(CatPic.Width, CatPic.Height)
         Using gCol As Graphics = Graphics.FromImage(cbmp)
             Dim cRect As New RectangleF(0, 0, CatPic.Width, CatPic.Height)
-            Dim g1Brush = New System.Drawing.Drawing2D.LinearGradientBrush(cRect, Color.White, catColor, System.Drawing.Drawing2D.LinearGradientMode.BackwardDiagonal)
-            gCol.FillRectangle(g1Brush, cRect)
+            Using g1Brush = New System.Drawing.Drawing2D.LinearGradientBrush(cRect, Color.White, catColor, System.Drawing.Drawing2D.LinearGradientMode.BackwardDiagonal)
+                gCol.FillRectangle(g1Brush, cRect)
+            End Using
         End Using
+        If CatPic.Image IsNot Nothing Then CatPic.Image.Dispose()
         CatPic.Image = cbmp
     End Sub
     Private Sub CatCombo_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CatCombo.SelectedValueChanged

@@ -108,12 +108,14 @@ Public Class CatsFrm
 
             s1 = Color.White
             Dim rectF1 As New RectangleF(0, 0, CatPic.Width, CatPic.Height)
-            Dim LinearBrush As New  _
+            Using LinearBrush As New  _
               Drawing2D.LinearGradientBrush(rectF1, s1, s2, _
               Drawing2D.LinearGradientMode.BackwardDiagonal)
-            LinkedMap.FillRectangle(LinearBrush, rectF1)
+                LinkedMap.FillRectangle(LinearBrush, rectF1)
+            End Using
         End Using
 
+        If CatPic.Image IsNot Nothing Then CatPic.Image.Dispose()
         CatPic.Image = MapImage
     End Sub
 
@@ -141,23 +143,20 @@ Public Class CatsFrm
         If Trim(CatTxt.Text) = String.Empty Then
             MsgBox("Must have some description; will not save blank rows.")
         Else
-            Dim SelIndex As Integer = ListBox1.SelectedIndex
-
             If AppData.Categories IsNot Nothing Then
                 Dim I As Integer
                 For I = 0 To AppData.Categories.Length - 1
                     If AppData.Categories(I).CatId = SelCatId Then
                         AppData.Categories(I).Name = Trim(CatTxt.Text)
                         AppData.Categories(I).RgbColor = CatPic.BackColor
-                        PopulateList(0)
+                        PopulateList(SelCatId)
                         Exit For
                     End If
                 Next
             End If
 
-            ' PopulateList(0) rebuilt the list, so the previous position is selected again, which
-            ' reloads CatTxt and CatPic from that item.
-            ListBox1.SelectedIndex = SelIndex
+            ' PopulateList rebuilt the sorted list and selected the saved category again by its id,
+            ' which reloads CatTxt and CatPic from that item.
             DataStore.SaveHistoryFile()
         End If
 

@@ -32,6 +32,10 @@ Public Class ExportFrm
         ' ExpForeChk drives document rows.
         Dim bExpFore As Boolean = Me.ExpDocChk.Checked
         Dim bExpDoc As Boolean = Me.ExpForeChk.Checked
+        ' Declared here so that Finally can release whatever a failure leaves open.
+        Dim fStream As StreamWriter = Nothing
+        Dim cmdSelect As SQLiteCommand = Nothing
+        Dim actRdr As SQLiteDataReader = Nothing
 
         Try
             Dim fdtFrom As DateTime = ExpDtFrom.Value
@@ -64,7 +68,7 @@ Public Class ExportFrm
 
             ' False overwrites rather than appends, and the header is written before the query, so
             ' a failure later leaves a header with partial rows.
-            Dim fStream As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(csvFilePath, False)
+            fStream = My.Computer.FileSystem.OpenTextFileWriter(csvFilePath, False)
             Me.Cursor = Cursors.WaitCursor
             Dim theQuote As String = Chr(34)
             Dim theDelim As String = ","
@@ -79,7 +83,7 @@ Public Class ExportFrm
                 fout.Append(theQuote & "FOREGROUND" & theQuote & theDelim)
             End If
             fStream.WriteLine(fout.ToString)
-            Dim cmdSelect As SQLiteCommand = Database.Connection.CreateCommand
+            cmdSelect = Database.Connection.CreateCommand
             Dim strSQL As String = "SELECT * FROM " & strPnlActivities & " WHERE"
             ' A row matches when its start or its end lies inside the range.
             strSQL = strSQL & "(" & strNStartTime & ">=@tmFrom AND " & strNStartTime & "<=@tmTo" & _
@@ -90,27 +94,27 @@ Public Class ExportFrm
             cmdSelect.CommandText = strSQL
             cmdSelect.Parameters.AddWithValue("@tmFrom", dblTmFrom)
             cmdSelect.Parameters.AddWithValue("@tmTo", dblTmTo)
-            Dim actRdr As SQLiteDataReader = cmdSelect.ExecuteReader()
+            actRdr = cmdSelect.ExecuteReader()
             While actRdr.Read
                 fout = New System.Text.StringBuilder
                 fout.Append(theQuote & CStr(AppData.gt(CInt(actRdr(strNStartTime)))) & theQuote & theDelim)
                 ' End time is start plus duration.
                 fout.Append(theQuote & CStr(AppData.gt(CInt(actRdr(strNStartTime)) + CInt(actRdr(strNDuration)))) & theQuote & theDelim)
-                fout.Append(theQuote & CStr(actRdr(strNTitle)) & theQuote & theDelim)
+                fout.Append(theQuote & Replace(CStr(actRdr(strNTitle)), theQuote, theQuote & theQuote) & theQuote & theDelim)
                 If CBool(actRdr(strNWheStarted)) Then
                     fout.Append(theQuote & "You" & theQuote & theDelim)
                 Else
                     fout.Append(theQuote & "Auto" & theQuote & theDelim)
                 End If
                 ' PenNo indexes Categories; an index outside it throws into the Catch.
-                fout.Append(theQuote & AppData.Categories(CInt(actRdr(strNPenNo))).Name & theQuote & theDelim)
+                fout.Append(theQuote & Replace(AppData.Categories(CInt(actRdr(strNPenNo))).Name, theQuote, theQuote & theQuote) & theQuote & theDelim)
                 If bExpFore Then
                     ' A null foreground still writes an empty quoted field, keeping the column
                     ' count.
                     If actRdr(strNForeground) Is System.DBNull.Value Then
                         fout.Append(theQuote & theQuote & theDelim)
                     Else
-                        fout.Append(theQuote & CStr(actRdr(strNForeground)) & theQuote & theDelim)
+                        fout.Append(theQuote & Replace(CStr(actRdr(strNForeground)), theQuote, theQuote & theQuote) & theQuote & theDelim)
                     End If
                 End If
 
@@ -125,6 +129,10 @@ Public Class ExportFrm
             MsgBox(cnt & " rows exported to file: " & csvFilePath, MsgBoxStyle.Information)
         Catch ex As Exception
             MsgBox("Export to csv failed: " & ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If actRdr IsNot Nothing Then actRdr.Close()
+            If cmdSelect IsNot Nothing Then cmdSelect.Dispose()
+            If fStream IsNot Nothing Then fStream.Close()
         End Try
         ' Reached after success and after the Catch alike.
         Me.Cursor = Cursors.Arrow

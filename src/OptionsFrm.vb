@@ -93,11 +93,13 @@ Public Class OptionsFrm
         run = rootkey.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
 
         ' Any value under the name counts as enabled, whatever path it holds.
-        If (run.GetValue(REGKEY) Is Nothing) Then
-            Return False
-        Else
-            Return True
-        End If
+        Using run
+            If (run.GetValue(REGKEY) Is Nothing) Then
+                Return False
+            Else
+                Return True
+            End If
+        End Using
     End Function
 
     Private Sub set_run_on_start(ByVal onOrOff As Boolean) 'turns on or off run on start option
@@ -106,15 +108,17 @@ Public Class OptionsFrm
             Dim rootkey As RegistryKey = Registry.CurrentUser
             run = rootkey.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
 
-            If (onOrOff) Then 'ON
-                Dim value As String = Application.ExecutablePath
-                run.SetValue(REGKEY, value)
-            Else 'OFF
-                ' DeleteValue throws when the value is absent, hence the check first.
-                If (Not (run.GetValue(REGKEY) Is Nothing)) Then
-                    run.DeleteValue(REGKEY) 'delete key if it exists
+            Using run
+                If (onOrOff) Then 'ON
+                    Dim value As String = Application.ExecutablePath
+                    run.SetValue(REGKEY, value)
+                Else 'OFF
+                    ' DeleteValue throws when the value is absent, hence the check first.
+                    If (Not (run.GetValue(REGKEY) Is Nothing)) Then
+                        run.DeleteValue(REGKEY) 'delete key if it exists
+                    End If
                 End If
-            End If
+            End Using
         Catch ex As Exception
             MsgBox("Could not set runonstart attribute")
         End Try

@@ -71,6 +71,7 @@ Public Class JobTests
                     fr.AddCatBtn.PerformClick()
                     fr.CatTxt.Text = "Games"
                     fr.SaveBtn.PerformClick()
+                    Assert.Equal("Games", fr.CatTxt.Text)
                     fr.ListBox1.SelectedItem = AppData.getCat(1)
                     fr.CatTxt.Text = "Office"
                     fr.SaveBtn.PerformClick()
@@ -93,7 +94,7 @@ Public Class JobTests
         Using fx As New AppFixture
             Dim day As New DateTime(2026, 3, 5)
             Dim at = Function(d As DateTime) New DateTimeOffset(d).ToUnixTimeSeconds()
-            fx.Exec("INSERT INTO ACTIVITIES VALUES (@p0, @p1, 300, 'report.txt', 1, 0, 0, 'Editor - report'), " &
+            fx.Exec("INSERT INTO ACTIVITIES VALUES (@p0, @p1, 300, 'report ""v2"".txt', 1, 0, 0, 'Editor - ""report""'), " &
                     "(@p2, @p2 + 60, 60, 'old.txt', 0, 1, 2, NULL), (@p3, @p3 + 60, 60, 'outside', 0, 1, 0, 'x')",
                     at(day.AddHours(10)), at(day.AddHours(10).AddSeconds(300)), at(day.AddDays(-20)), at(day.AddDays(-10)))
             Dim csv As String = IO.Path.GetTempFileName()
@@ -123,7 +124,7 @@ Public Class JobTests
             Assert.Equal({
                 q & "Start-Time" & q & "," & q & "End-Time" & q & "," & q & "URL" & q & "," & q & "WHO" & q & "," & q & "CATEGORY" & q & "," & q & "FOREGROUND" & q & ",",
                 q & CStr(day.AddDays(-20)) & q & "," & q & CStr(day.AddDays(-20).AddSeconds(60)) & q & "," & q & "old.txt" & q & "," & q & "Auto" & q & "," & q & "Leisure" & q & "," & q & q & ",",
-                q & CStr(day.AddHours(10)) & q & "," & q & CStr(day.AddHours(10).AddSeconds(300)) & q & "," & q & "report.txt" & q & "," & q & "You" & q & "," & q & "Work" & q & "," & q & "Editor - report" & q & ","},
+                q & CStr(day.AddHours(10)) & q & "," & q & CStr(day.AddHours(10).AddSeconds(300)) & q & "," & q & "report """"v2"""".txt" & q & "," & q & "You" & q & "," & q & "Work" & q & "," & q & "Editor - """"report""""" & q & ","},
                 IO.File.ReadAllLines(csv))
             IO.File.Delete(csv)
         End Using
@@ -138,8 +139,9 @@ Public Class JobTests
 
     <Fact>
     Public Sub OptionsShowsAppliesAndPersistsTheValuesSetsRunAtStartAndUnhides()
-        Dim run As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
-        run.DeleteValue("TaskCanvas", False)
+        ' The program closes its key, so each read opens the key again, as the program does.
+        Dim run = Function() Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
+        run().DeleteValue("TaskCanvas", False)
         Using fx As New AppFixture(AppFixture.Seed & "INSERT INTO OPTIONS VALUES ('auto_hide_time', 30);")
             Dim idle As Decimal, hidden As String = Nothing
             AppFixture.Answer("OptionsFrm",
@@ -162,7 +164,7 @@ Public Class JobTests
             Assert.Equal("Hidden tool", hidden)
             Assert.Equal(2000, fx.Main.poll_timer.Interval)
             Assert.True(fx.Main.TopMost)
-            Assert.NotNull(run.GetValue("TaskCanvas"))
+            Assert.NotNull(run().GetValue("TaskCanvas"))
             Assert.Equal(3, fx.Main.AppList.Items.Count)
 
             fx.Main.Close()
@@ -179,7 +181,7 @@ Public Class JobTests
                     CType(f, OptionsFrm).OkButton.PerformClick()
                 End Sub)
             TaskCanvas.My.MyProject.Forms.TaskCanvasMainFrm.OptionsMenuItem.PerformClick()
-            Assert.Null(run.GetValue("TaskCanvas"))
+            Assert.Null(run().GetValue("TaskCanvas"))
         End Using
     End Sub
 
