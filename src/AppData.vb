@@ -43,7 +43,7 @@ Public Module AppData
         ''' <summary>A category's CatId; 0 = none.</summary>
         Public p_cat_no As Integer
         ''' <summary>1 = hidden.</summary>
-        Public enabled As Integer
+        Public p_hidden As Integer
     End Structure
 
     Public Structure TaskItem
@@ -85,7 +85,7 @@ Public Module AppData
     ''' <summary>
     ''' The local time of an instant that the database keeps as seconds.
     ''' </summary>
-    Public Function gt(ByVal seconds As Double) As DateTime
+    Public Function DoubleToTime(ByVal seconds As Double) As DateTime
         Return Epoch.AddSeconds(seconds).ToLocalTime()
     End Function
 

@@ -18,7 +18,7 @@ Public Module DataStore
                     doc.p_doc_track = CBool(row(4))
                     doc.p_ignore_docs = CStr(row(5))
                     doc.p_cat_no = CInt(row(6))
-                    doc.enabled = CInt(row(7))
+                    doc.p_hidden = CInt(row(7))
                     ReDim Preserve AppData.Documents(CInt(row(0)))
                     AppData.Documents(CInt(row(0))) = doc
                 End While
@@ -64,8 +64,8 @@ Public Module DataStore
             If opts.ContainsKey("tray_on_background") Then AppData.tray_on_background = CBool(opts("tray_on_background"))
             If opts.ContainsKey("startup_minimized") Then AppData.startup_minimized = CBool(opts("startup_minimized"))
             If opts.ContainsKey("wheel_zoom") Then AppData.wheel_zoom = CBool(opts("wheel_zoom"))
-            If opts.ContainsKey("do_not_update_from") Then AppData.do_not_update_from = AppData.gt(opts("do_not_update_from"))
-            If opts.ContainsKey("do_not_update_to") Then AppData.do_not_update_to = AppData.gt(opts("do_not_update_to"))
+            If opts.ContainsKey("do_not_update_from") Then AppData.do_not_update_from = AppData.DoubleToTime(opts("do_not_update_from"))
+            If opts.ContainsKey("do_not_update_to") Then AppData.do_not_update_to = AppData.DoubleToTime(opts("do_not_update_to"))
             If opts.ContainsKey("do_not_update_from_on") Then AppData.do_not_update_from_on = CBool(opts("do_not_update_from_on"))
             If opts.ContainsKey("do_not_update_to_on") Then AppData.do_not_update_to_on = CBool(opts("do_not_update_to_on"))
         End Using
@@ -88,7 +88,7 @@ Public Module DataStore
                         cmd.Parameters.AddWithValue("@track", .p_doc_track)
                         cmd.Parameters.AddWithValue("@ignore", .p_ignore_docs)
                         cmd.Parameters.AddWithValue("@cat", .p_cat_no)
-                        cmd.Parameters.AddWithValue("@hidden", .enabled)
+                        cmd.Parameters.AddWithValue("@hidden", .p_hidden)
                         cmd.Parameters.AddWithValue("@id", i)
                         cmd.ExecuteNonQuery()
                     End If

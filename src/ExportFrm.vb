@@ -97,9 +97,9 @@ Public Class ExportFrm
             actRdr = cmdSelect.ExecuteReader()
             While actRdr.Read
                 fout = New System.Text.StringBuilder
-                fout.Append(theQuote & CStr(AppData.gt(CInt(actRdr(strNStartTime)))) & theQuote & theDelim)
+                fout.Append(theQuote & CStr(AppData.DoubleToTime(CInt(actRdr(strNStartTime)))) & theQuote & theDelim)
                 ' End time is start plus duration.
-                fout.Append(theQuote & CStr(AppData.gt(CInt(actRdr(strNStartTime)) + CInt(actRdr(strNDuration)))) & theQuote & theDelim)
+                fout.Append(theQuote & CStr(AppData.DoubleToTime(CInt(actRdr(strNStartTime)) + CInt(actRdr(strNDuration)))) & theQuote & theDelim)
                 fout.Append(theQuote & Replace(CStr(actRdr(strNTitle)), theQuote, theQuote & theQuote) & theQuote & theDelim)
                 If CBool(actRdr(strNWheStarted)) Then
                     fout.Append(theQuote & "You" & theQuote & theDelim)

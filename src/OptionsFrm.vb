@@ -50,7 +50,7 @@ Public Class OptionsFrm
         ' Index 0 of Documents is skipped. hidden_procs maps each list position to its Documents
         ' index, so both must be filled in the same order.
         For i As Integer = 1 To AppData.Documents.Length - 1
-            If (AppData.Documents(i).enabled = 1) Then
+            If (AppData.Documents(i).p_hidden = 1) Then
                 HiddenList.Items.Add(AppData.Documents(i).p_name)
                 hidden_procs(hid_procs) = i
                 hid_procs += 1
@@ -139,7 +139,7 @@ Public Class OptionsFrm
     Private Sub UnhideButton_Click(sender As System.Object, e As System.EventArgs) Handles UnhideButton.Click
         Dim i = HiddenList.SelectedIndex
         If (i > -1) Then
-            AppData.Documents(hidden_procs(i)).enabled = 0
+            AppData.Documents(hidden_procs(i)).p_hidden = 0
             ' The list is rebuilt so that hidden_procs stays aligned with the remaining items.
             updateLst()
         End If

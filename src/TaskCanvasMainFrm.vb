@@ -39,7 +39,7 @@ Public Class TaskCanvasMainFrm
         AppList.Items.Clear()
         For i As Integer = 1 To AppData.Documents.Length - 1
             ' An id with no application in the database has no name.
-            If AppData.Documents(i).p_name IsNot Nothing AndAlso AppData.Documents(i).enabled = 0 Then
+            If AppData.Documents(i).p_name IsNot Nothing AndAlso AppData.Documents(i).p_hidden = 0 Then
                 Dim key As String = i.ToString
                 If Not AppImageList.Images.ContainsKey(key) Then
                     Try

@@ -173,7 +173,7 @@ Public Class JobTests
             DataStore.Load()
             Assert.Equal(2, AppData.canvas_update_rate)
             Assert.True(AppData.startup_minimized)
-            Assert.Equal(0, AppData.Documents(3).enabled)
+            Assert.Equal(0, AppData.Documents(3).p_hidden)
 
             AppFixture.Answer("OptionsFrm",
                 Sub(f)

@@ -7,7 +7,7 @@ Public Class RuleTests
     Public Sub TimesConvertToSecondsAndBackAndReadAsDurations()
         Assert.Equal(0.0, AppData.TimeToDouble(New DateTime(1970, 1, 1, 0, 0, 0, DateTimeKind.Utc)))
         Dim local As New DateTime(2026, 7, 14, 23, 59, 58)
-        Assert.Equal(local, AppData.gt(AppData.TimeToDouble(local)))
+        Assert.Equal(local, AppData.DoubleToTime(AppData.TimeToDouble(local)))
         Assert.Equal("0:00:00", AppData.TimeInterval(0))
         Assert.Equal("1:02:05", AppData.TimeInterval(3725))
         Assert.Equal("26:00:01", AppData.TimeInterval(93601))
@@ -19,7 +19,7 @@ Public Class RuleTests
             AppData.Categories(0).RgbColor = Color.FromArgb(128, 1, 2, 3)
             AppData.Documents(2).p_doc_track = True
             AppData.Documents(2).p_ignore_docs = "a.txt"
-            AppData.Documents(2).enabled = 1
+            AppData.Documents(2).p_hidden = 1
             AppData.wheel_zoom = True
             AppData.do_not_update_to_on = True
             AppData.do_not_update_from = New DateTime(2026, 1, 2, 8, 30, 0)
@@ -33,7 +33,7 @@ Public Class RuleTests
             Assert.Equal(Color.FromArgb(128, 1, 2, 3).ToArgb, AppData.Categories(0).RgbColor.ToArgb)
             Assert.True(AppData.Documents(2).p_doc_track)
             Assert.Equal("a.txt", AppData.Documents(2).p_ignore_docs)
-            Assert.Equal(1, AppData.Documents(2).enabled)
+            Assert.Equal(1, AppData.Documents(2).p_hidden)
             Assert.True(AppData.wheel_zoom)
             Assert.True(AppData.do_not_update_to_on)
             Assert.False(AppData.do_not_update_from_on)
