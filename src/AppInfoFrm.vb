@@ -7,7 +7,7 @@ Public Class AppInfoFrm
     Private catidReference As Integer()
 
 
-    Private Sub frm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub AppInfoFrm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Me.Icon = My.Forms.TaskCanvasMainFrm.Icon
             AppIcon.Image = My.Forms.TaskCanvasMainFrm.AppImageList.Images(DocId.ToString)
@@ -15,43 +15,43 @@ Public Class AppInfoFrm
                 ' Falls back to image 0 when no image is keyed by DocId.
                 AppIcon.Image = My.Forms.TaskCanvasMainFrm.AppImageList.Images(0)
             End If
-            Dim catLookup As New AppData.TaskItem
+            Dim task As New AppData.TaskItem
             ' Index 0 is skipped, and the last task whose cat_id equals DocId wins.
             For d As Integer = 1 To AppData.Tasks.Length - 1
                 If AppData.Tasks(d).cat_id = DocId Then
-                    catLookup = AppData.Tasks(d)
+                    task = AppData.Tasks(d)
                 End If
             Next
             TitleLbl.Text = AppData.Documents(DocId).p_name
             Me.Text = AppData.Documents(DocId).p_name
             FileLbl.Text = AppData.Documents(DocId).p_path
-            docLbl.Text = catLookup.cat_title
-            Dim doclbls As String = String.Empty
+            docLbl.Text = task.cat_title
+            Dim fileInfo As String = String.Empty
             ' This inner Try lets a missing or unreadable file show a message without aborting the
             ' rest of the load.
             Try
                 Dim fvi As FileVersionInfo = FileVersionInfo.GetVersionInfo(AppData.Documents(DocId).p_path)
                 ' In VB, Nothing = String.Empty is True, so null version fields are skipped as
                 ' well as empty ones.
-                If Not fvi.FileDescription = String.Empty Then doclbls &= fvi.FileDescription & vbCrLf
-                If Not fvi.FileVersion = String.Empty Then doclbls &= fvi.FileVersion & vbCrLf
-                If Not fvi.ProductName = String.Empty Then doclbls &= fvi.ProductName & vbCrLf
-                If Not fvi.CompanyName = String.Empty Then doclbls &= fvi.CompanyName & vbCrLf
-                If Not fvi.Comments = String.Empty Then doclbls &= fvi.Comments
+                If Not fvi.FileDescription = String.Empty Then fileInfo &= fvi.FileDescription & vbCrLf
+                If Not fvi.FileVersion = String.Empty Then fileInfo &= fvi.FileVersion & vbCrLf
+                If Not fvi.ProductName = String.Empty Then fileInfo &= fvi.ProductName & vbCrLf
+                If Not fvi.CompanyName = String.Empty Then fileInfo &= fvi.CompanyName & vbCrLf
+                If Not fvi.Comments = String.Empty Then fileInfo &= fvi.Comments
 
             Catch ex As Exception
-                doclbls = "File Information error"
+                fileInfo = "File Information error"
             End Try
 
-            fileInfoLbl.Text = doclbls
-            If catLookup.cat_path = String.Empty Then
+            fileInfoLbl.Text = fileInfo
+            If task.cat_path = String.Empty Then
                 If AppData.Documents(DocId).p_work_mode = 1 Then
                     docLbl.Text = "Working"
                 Else
                     docLbl.Text = "Non Working"
                 End If
             Else
-                docLbl.Text = catLookup.cat_title
+                docLbl.Text = task.cat_title
             End If
             DocTrackChk.Checked = AppData.Documents(DocId).p_doc_track
             IgnoreDocTxt.Text = AppData.Documents(DocId).p_ignore_docs
@@ -63,33 +63,33 @@ Public Class AppInfoFrm
     End Sub
 
     Private Sub Closebtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Closebtn.Click
-        ' The doc-tracking fields are copied back before dosave, so the save includes them.
-        setCatCombo()
+        ' The doc-tracking fields are copied back before SaveHistoryFile, so the save includes them.
+        setDocTracking()
         DataStore.SaveHistoryFile()
         Me.Close()
 
     End Sub
-    Private Sub setCatCombo()
+    Private Sub setDocTracking()
         AppData.Documents(DocId).p_doc_track = DocTrackChk.Checked
         AppData.Documents(DocId).p_ignore_docs = IgnoreDocTxt.Text
     End Sub
     Private Sub displayCats()
         'table for combo 0..n => cat_id 
         ReDim catidReference(AppData.Categories.Length - 1)
-        Dim doxref As Integer = 0
+        Dim comboIndex As Integer = 0
         CatCombo.Items.Clear()
         For Each cl As AppData.CategoryInfo In AppData.Categories
             CatCombo.Items.Add(cl.Name)
-            catidReference(doxref) = cl.CatId
-            doxref += 1
+            catidReference(comboIndex) = cl.CatId
+            comboIndex += 1
         Next
 
 
         If AppData.Documents(DocId).p_cat_no > 0 Then
-            Dim cpx As AppData.CategoryInfo = AppData.getCat(AppData.Documents(DocId).p_cat_no)
+            Dim cat As AppData.CategoryInfo = AppData.getCat(AppData.Documents(DocId).p_cat_no)
             ' Selection is by title, so when titles repeat, the first matching item is chosen.
-            CatCombo.SelectedItem = cpx.Name
-            lblDescriptionChange(cpx.RgbColor)
+            CatCombo.SelectedItem = cat.Name
+            showCatColor(cat.RgbColor)
 
         Else
 
@@ -174,7 +174,7 @@ Public Class AppInfoFrm
             updateTitle()
         End If
     End Sub
-    Private Sub lblDescriptionChange(ByVal catColor As Color)
+    Private Sub showCatColor(ByVal catColor As Color)
         Dim cbmp As New Bitmap(CatPic.Width, CatPic.Height)
         Using gCol As Graphics = Graphics.FromImage(cbmp)
             Dim cRect As New RectangleF(0, 0, CatPic.Width, CatPic.Height)
@@ -191,8 +191,8 @@ Public Class AppInfoFrm
             ' the same order as Items. Setting SelectedIndex there also raises this event, so a
             ' document with p_cat_no 0 gets the first category's id.
             AppData.Documents(DocId).p_cat_no = catidReference(CatCombo.SelectedIndex)
-            Dim catPrx = AppData.getCat(AppData.Documents(DocId).p_cat_no)
-            lblDescriptionChange(catPrx.RgbColor)
+            Dim cat = AppData.getCat(AppData.Documents(DocId).p_cat_no)
+            showCatColor(cat.RgbColor)
         End If
     End Sub
 
