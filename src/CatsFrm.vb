@@ -3,7 +3,7 @@ Imports System.Drawing.Drawing2D
 Public Class CatsFrm
 
     Dim SelCatId As Integer = -1
-    Dim UpdCatId As Integer = -1
+    Dim MaxCatId As Integer = -1
     Private rnd As New Random()
 
     Public Sub New()
@@ -21,27 +21,22 @@ Public Class CatsFrm
     End Sub
     Private Sub PopulateList(Optional ByVal SelId As Integer = -1)
         Dim I As Integer
-        Dim NCats As Integer
 
         If AppData.Categories Is Nothing Then
             Return
         End If
 
-        NCats = 0
         ListBox1.Items.Clear()
 
-        Dim Cats() As AppData.CategoryInfo
         Dim Cat As AppData.CategoryInfo
 
-        Cats = AppData.Categories
-        For Each Cat In Cats
+        For Each Cat In AppData.Categories
             ListBox1.Items.Add(Cat)
-            NCats += 1
 
-            ' UpdCatId only ever rises to the highest CatId seen, so a new category's id is one
+            ' MaxCatId only ever rises to the highest CatId seen, so a new category's id is one
             ' past the current maximum.
-            If (Cat.CatId > UpdCatId) Then
-                UpdCatId = Cat.CatId
+            If (Cat.CatId > MaxCatId) Then
+                MaxCatId = Cat.CatId
             End If
         Next
 
@@ -68,7 +63,7 @@ Public Class CatsFrm
         End If
 
         Dim Cat As New AppData.CategoryInfo
-        Cat.CatId = UpdCatId + 1
+        Cat.CatId = MaxCatId + 1
         Cat.Name = "New Cat " + CStr(Cat.CatId)
         Cat.RgbColor = RandomRGBColor()
         AppData.Categories(AppData.Categories.Length - 1) = Cat
@@ -98,20 +93,17 @@ Public Class CatsFrm
         Me.Close()
     End Sub
 
-    Private Sub MakeBitmap(ByVal s2 As Color)
+    Private Sub MakeBitmap(ByVal catColor As Color)
 
         Dim MapImage As New Bitmap(CatPic.Width, CatPic.Height)
 
-        Using LinkedMap As Graphics = Graphics.FromImage(MapImage)
+        Using MapGraphics As Graphics = Graphics.FromImage(MapImage)
 
-            Dim s1 As Color
-
-            s1 = Color.White
             Dim rectF1 As New RectangleF(0, 0, CatPic.Width, CatPic.Height)
             Using LinearBrush As New  _
-              Drawing2D.LinearGradientBrush(rectF1, s1, s2, _
+              Drawing2D.LinearGradientBrush(rectF1, Color.White, catColor, _
               Drawing2D.LinearGradientMode.BackwardDiagonal)
-                LinkedMap.FillRectangle(LinearBrush, rectF1)
+                MapGraphics.FillRectangle(LinearBrush, rectF1)
             End Using
         End Using
 
