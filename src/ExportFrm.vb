@@ -16,7 +16,7 @@ Public Class ExportFrm
         Me.Hide()
     End Sub
 
-    Private Sub CSVBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CsvButton.Click
+    Private Sub CsvButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CsvButton.Click
         expCSV()
     End Sub
     Private Sub expCSV()
@@ -26,7 +26,7 @@ Public Class ExportFrm
             Exit Sub
         End If
 
-        Dim fout As System.Text.StringBuilder = New System.Text.StringBuilder
+        Dim fout As New StringBuilder
 
         ' ExpDocChk carries the foreground caption, so it drives the foreground column, and
         ' ExpForeChk drives document rows.
@@ -41,7 +41,7 @@ Public Class ExportFrm
             Dim fdtFrom As DateTime = ExpDtFrom.Value
             Dim fdtTo As DateTime = ExpDtTo.Value
             ' Equal dates pass and export that single day.
-            If fdtFrom > fdtTo Or fdtTo < fdtFrom Then
+            If fdtFrom > fdtTo Then
                 MsgBox("Your starting date is after your ending date.", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
@@ -54,10 +54,9 @@ Public Class ExportFrm
             Dim dblTmTo As Double = AppData.TimeToDouble(fdtTo)
 
 
-            Dim saveExport As String = "Comma-Separated File (*.csv) | *.csv"
             Dim csvFilePath As String
             With SaveFileDialog1
-                .Filter = saveExport
+                .Filter = "Comma-Separated File (*.csv) | *.csv"
                 .OverwritePrompt = True
                 .CheckPathExists = True
                 If (.ShowDialog = Windows.Forms.DialogResult.Cancel) Then Exit Sub
@@ -96,7 +95,7 @@ Public Class ExportFrm
             cmdSelect.Parameters.AddWithValue("@tmTo", dblTmTo)
             actRdr = cmdSelect.ExecuteReader()
             While actRdr.Read
-                fout = New System.Text.StringBuilder
+                fout = New StringBuilder
                 fout.Append(theQuote & CStr(AppData.DoubleToTime(CInt(actRdr(strNStartTime)))) & theQuote & theDelim)
                 ' End time is start plus duration.
                 fout.Append(theQuote & CStr(AppData.DoubleToTime(CInt(actRdr(strNStartTime)) + CInt(actRdr(strNDuration)))) & theQuote & theDelim)
