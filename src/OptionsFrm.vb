@@ -1,7 +1,7 @@
 Imports Microsoft.Win32
 
 Public Class OptionsFrm
-    Private REGKEY As String = "TaskCanvas" 'name of the value in the Run key
+    Private RunValueName As String = "TaskCanvas" 'name of the value in the Run key
     Private updated_settings As Boolean 'whether the user changed the run on start option
     Private hidden_procs() As Integer  'hidden processes, used for the select process event
     Sub New()
@@ -16,9 +16,9 @@ Public Class OptionsFrm
             ' NumericUpDown throws if a stored value is outside its Minimum..Maximum (1..100000
             ' here, 1..1000 for the rates). The Catch then leaves the remaining controls at their
             ' designer defaults.
-            IdleNumeric.Value = CInt(AppData.auto_hide_time)
-            UpdateRateNumeric.Value = CInt(AppData.canvas_update_rate)
-            StatUpdateRateNumeric.Value = CInt(AppData.statistics_update_rate)
+            IdleNumeric.Value = AppData.auto_hide_time
+            UpdateRateNumeric.Value = AppData.canvas_update_rate
+            StatUpdateRateNumeric.Value = AppData.statistics_update_rate
             AlwaysOnTopCheck.Checked = My.Forms.TaskCanvasMainFrm.TopMost
 
             RunAtStartupCheck.Checked = get_run_on_start() ''run on startup property
@@ -88,13 +88,11 @@ Public Class OptionsFrm
     End Sub
 
     Private Function get_run_on_start() As Boolean 'checks to see whether the app starts when windows starts
-        Dim run As RegistryKey
-        Dim rootkey As RegistryKey = Registry.CurrentUser
-        run = rootkey.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+        Dim run As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
 
         ' Any value under the name counts as enabled, whatever path it holds.
         Using run
-            If (run.GetValue(REGKEY) Is Nothing) Then
+            If (run.GetValue(RunValueName) Is Nothing) Then
                 Return False
             Else
                 Return True
@@ -104,18 +102,15 @@ Public Class OptionsFrm
 
     Private Sub set_run_on_start(ByVal onOrOff As Boolean) 'turns on or off run on start option
         Try
-            Dim run As RegistryKey
-            Dim rootkey As RegistryKey = Registry.CurrentUser
-            run = rootkey.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+            Dim run As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
 
             Using run
                 If (onOrOff) Then 'ON
-                    Dim value As String = Application.ExecutablePath
-                    run.SetValue(REGKEY, value)
+                    run.SetValue(RunValueName, Application.ExecutablePath)
                 Else 'OFF
                     ' DeleteValue throws when the value is absent, hence the check first.
-                    If (Not (run.GetValue(REGKEY) Is Nothing)) Then
-                        run.DeleteValue(REGKEY) 'delete key if it exists
+                    If (Not (run.GetValue(RunValueName) Is Nothing)) Then
+                        run.DeleteValue(RunValueName) 'delete the value if it exists
                     End If
                 End If
             End Using
