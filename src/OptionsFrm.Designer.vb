@@ -28,10 +28,10 @@ Partial Class OptionsFrm
         Me.StartMinimizedCheck = New System.Windows.Forms.CheckBox()
         Me.StartupGroup = New System.Windows.Forms.GroupBox()
         Me.AlwaysOnTopCheck = New System.Windows.Forms.CheckBox()
-        Me.HintLabel = New System.Windows.Forms.Label()
+        Me.StatisticsRateLabel = New System.Windows.Forms.Label()
         Me.UnitLabel = New System.Windows.Forms.Label()
-        Me.StartupLabel = New System.Windows.Forms.Label()
-        Me.TitleLabel = New System.Windows.Forms.Label()
+        Me.InspectorIdleLabel = New System.Windows.Forms.Label()
+        Me.GraphRateLabel = New System.Windows.Forms.Label()
         Me.OptionsTabs = New System.Windows.Forms.TabControl()
         Me.GeneralTab = New System.Windows.Forms.TabPage()
         Me.WheelZoomGroup = New System.Windows.Forms.GroupBox()
@@ -119,16 +119,16 @@ Partial Class OptionsFrm
         Me.AlwaysOnTopCheck.Text = "Always on Top"
         Me.AlwaysOnTopCheck.UseVisualStyleBackColor = True
         '
-        'HintLabel
+        'StatisticsRateLabel
         '
-        Me.HintLabel.AutoSize = True
-        Me.HintLabel.BackColor = System.Drawing.Color.White
-        Me.HintLabel.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.HintLabel.Location = New System.Drawing.Point(18, 78)
-        Me.HintLabel.Name = "HintLabel"
-        Me.HintLabel.Size = New System.Drawing.Size(110, 13)
-        Me.HintLabel.TabIndex = 5
-        Me.HintLabel.Text = "Statistics update rate:"
+        Me.StatisticsRateLabel.AutoSize = True
+        Me.StatisticsRateLabel.BackColor = System.Drawing.Color.White
+        Me.StatisticsRateLabel.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.StatisticsRateLabel.Location = New System.Drawing.Point(18, 78)
+        Me.StatisticsRateLabel.Name = "StatisticsRateLabel"
+        Me.StatisticsRateLabel.Size = New System.Drawing.Size(110, 13)
+        Me.StatisticsRateLabel.TabIndex = 5
+        Me.StatisticsRateLabel.Text = "Statistics update rate:"
         '
         'UnitLabel
         '
@@ -141,27 +141,27 @@ Partial Class OptionsFrm
         Me.UnitLabel.TabIndex = 4
         Me.UnitLabel.Text = "(milliseconds)"
         '
-        'StartupLabel
+        'InspectorIdleLabel
         '
-        Me.StartupLabel.AutoSize = True
-        Me.StartupLabel.BackColor = System.Drawing.Color.White
-        Me.StartupLabel.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.StartupLabel.Location = New System.Drawing.Point(18, 46)
-        Me.StartupLabel.Name = "StartupLabel"
-        Me.StartupLabel.Size = New System.Drawing.Size(125, 13)
-        Me.StartupLabel.TabIndex = 1
-        Me.StartupLabel.Text = "Process inspector idle:"
+        Me.InspectorIdleLabel.AutoSize = True
+        Me.InspectorIdleLabel.BackColor = System.Drawing.Color.White
+        Me.InspectorIdleLabel.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.InspectorIdleLabel.Location = New System.Drawing.Point(18, 46)
+        Me.InspectorIdleLabel.Name = "InspectorIdleLabel"
+        Me.InspectorIdleLabel.Size = New System.Drawing.Size(125, 13)
+        Me.InspectorIdleLabel.TabIndex = 1
+        Me.InspectorIdleLabel.Text = "Process inspector idle:"
         '
-        'TitleLabel
+        'GraphRateLabel
         '
-        Me.TitleLabel.AutoSize = True
-        Me.TitleLabel.BackColor = System.Drawing.Color.White
-        Me.TitleLabel.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.TitleLabel.Location = New System.Drawing.Point(18, 23)
-        Me.TitleLabel.Name = "TitleLabel"
-        Me.TitleLabel.Size = New System.Drawing.Size(104, 13)
-        Me.TitleLabel.TabIndex = 0
-        Me.TitleLabel.Text = "Graph update rate:"
+        Me.GraphRateLabel.AutoSize = True
+        Me.GraphRateLabel.BackColor = System.Drawing.Color.White
+        Me.GraphRateLabel.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.GraphRateLabel.Location = New System.Drawing.Point(18, 23)
+        Me.GraphRateLabel.Name = "GraphRateLabel"
+        Me.GraphRateLabel.Size = New System.Drawing.Size(104, 13)
+        Me.GraphRateLabel.TabIndex = 0
+        Me.GraphRateLabel.Text = "Graph update rate:"
         '
         'OptionsTabs
         '
@@ -216,9 +216,9 @@ Partial Class OptionsFrm
         Me.TimingTab.Controls.Add(Me.UpdateRateNumeric)
         Me.TimingTab.Controls.Add(Me.TimeRangeGroup)
         Me.TimingTab.Controls.Add(Me.HideBackgroundCheck)
-        Me.TimingTab.Controls.Add(Me.TitleLabel)
-        Me.TimingTab.Controls.Add(Me.HintLabel)
-        Me.TimingTab.Controls.Add(Me.StartupLabel)
+        Me.TimingTab.Controls.Add(Me.GraphRateLabel)
+        Me.TimingTab.Controls.Add(Me.StatisticsRateLabel)
+        Me.TimingTab.Controls.Add(Me.InspectorIdleLabel)
         Me.TimingTab.Controls.Add(Me.UnitLabel)
         Me.TimingTab.Location = New System.Drawing.Point(4, 22)
         Me.TimingTab.Name = "TimingTab"
@@ -401,10 +401,10 @@ Partial Class OptionsFrm
     Friend WithEvents RunAtStartupCheck As System.Windows.Forms.CheckBox
     Friend WithEvents StartMinimizedCheck As System.Windows.Forms.CheckBox
     Friend WithEvents StartupGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents StartupLabel As System.Windows.Forms.Label
-    Friend WithEvents TitleLabel As System.Windows.Forms.Label
+    Friend WithEvents InspectorIdleLabel As System.Windows.Forms.Label
+    Friend WithEvents GraphRateLabel As System.Windows.Forms.Label
     Friend WithEvents UnitLabel As System.Windows.Forms.Label
-    Friend WithEvents HintLabel As System.Windows.Forms.Label
+    Friend WithEvents StatisticsRateLabel As System.Windows.Forms.Label
     Friend WithEvents AlwaysOnTopCheck As System.Windows.Forms.CheckBox
     Friend WithEvents OptionsTabs As System.Windows.Forms.TabControl
     Friend WithEvents GeneralTab As System.Windows.Forms.TabPage
