@@ -40,7 +40,7 @@ Partial Class ExportFrm
         'CsvButton
         '
         Me.CsvButton.Location = New System.Drawing.Point(33, 204)
-        Me.CsvButton.Name = "CSVBtn"
+        Me.CsvButton.Name = "CsvButton"
         Me.CsvButton.Size = New System.Drawing.Size(114, 32)
         Me.CsvButton.TabIndex = 0
         Me.CsvButton.Text = "Export to CSV"
@@ -70,7 +70,7 @@ Partial Class ExportFrm
         '
         Me.ExpDtTo.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.ExpDtTo.Location = New System.Drawing.Point(230, 29)
-        Me.ExpDtTo.Name = "ExDtTo"
+        Me.ExpDtTo.Name = "ExpDtTo"
         Me.ExpDtTo.Size = New System.Drawing.Size(115, 20)
         Me.ExpDtTo.TabIndex = 12
         '
@@ -78,7 +78,7 @@ Partial Class ExportFrm
         '
         Me.ExpDtFrom.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.ExpDtFrom.Location = New System.Drawing.Point(57, 30)
-        Me.ExpDtFrom.Name = "ExDtFrom"
+        Me.ExpDtFrom.Name = "ExpDtFrom"
         Me.ExpDtFrom.Size = New System.Drawing.Size(115, 20)
         Me.ExpDtFrom.TabIndex = 11
         '
